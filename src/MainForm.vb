@@ -98,7 +98,7 @@ Public Class MainForm
 
             ' A file too short to hold the version offset gets the default index, and its group is
             ' disabled so it cannot be saved.
-            If FileLen(Application.StartupPath & "\docs\Temp\dt0f.img") < 39641136 Then
+            If FileLen(Application.StartupPath & "\docs\Temp\dt0f.img") <= 39641136 Then
 
                 ComboVer.SelectedIndex = 0
 
