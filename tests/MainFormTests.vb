@@ -53,10 +53,12 @@ Public Class MainFormTests
         Process.Start("chmod", "+x " & Path.Combine(folder, "explorer")).WaitForExit()
         Environment.SetEnvironmentVariable("PATH", folder & ":" & Environment.GetEnvironmentVariable("PATH"))
 
+        Dim clicked As Integer = 0
         For Each link As ToolStripMenuItem In {form.WinsarToolStripMenuItem, form.ModdingwayToolStripMenuItem, form.MyFaceBookFanPageToolStripMenuItem}
             link.PerformClick()
-            Dim count As Integer = form.AboutToolStripMenuItem.DropDownItems.IndexOf(link)
-            Assert.True(WaitFor(Function() File.Exists(log) AndAlso File.ReadAllLines(log).Length = count))
+            clicked += 1
+            Dim expected As Integer = clicked
+            Assert.True(WaitFor(Function() File.Exists(log) AndAlso File.ReadAllLines(log).Length = expected))
         Next
 
         Assert.Equal({"http://www.winsar.ir", "http://www.moddingway.com", "http://fanpage.example/pages/tool-fans"}, File.ReadAllLines(log))
