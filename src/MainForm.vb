@@ -112,9 +112,12 @@ Public Class MainForm
                 Dim versionindicat As Byte
                 Dim binaryreaderdt0f As New BinaryReader(File.Open(Application.StartupPath & "\docs\Temp\dt0f.img", FileMode.Open))
 
-                binaryreaderdt0f.BaseStream.Seek(39641136, SeekOrigin.Begin)
-                versionindicat = binaryreaderdt0f.ReadByte()
-                binaryreaderdt0f.Close()
+                Try
+                    binaryreaderdt0f.BaseStream.Seek(39641136, SeekOrigin.Begin)
+                    versionindicat = binaryreaderdt0f.ReadByte()
+                Finally
+                    binaryreaderdt0f.Close()
+                End Try
 
                 ' 49 selects index 0 and 50 selects index 1. Any other byte falls back to index 0.
                 If versionindicat = 49 Then
@@ -218,19 +221,22 @@ Public Class MainForm
             System.IO.File.WriteAllBytes(Open.FileName, sambadd)
 
             binaryeditreader = New BinaryReader(File.Open(Open.FileName, FileMode.Open))
-            binaryeditreader.BaseStream.Seek(788, SeekOrigin.Begin)
+            Try
+                binaryeditreader.BaseStream.Seek(788, SeekOrigin.Begin)
 
-            Dim PV2 As Byte = binaryeditreader.ReadByte
+                Dim PV2 As Byte = binaryeditreader.ReadByte
 
-            If PV2 = 200 Then
-                datapackVersion.SelectedIndex = 2
-            ElseIf PV2 = 100 Then
-                datapackVersion.SelectedIndex = 1
-            Else
-                datapackVersion.SelectedIndex = 0
+                If PV2 = 200 Then
+                    datapackVersion.SelectedIndex = 2
+                ElseIf PV2 = 100 Then
+                    datapackVersion.SelectedIndex = 1
+                Else
+                    datapackVersion.SelectedIndex = 0
 
-            End If
-            binaryeditreader.Close()
+                End If
+            Finally
+                binaryeditreader.Close()
+            End Try
 
         End If
     End Sub
