@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Runtime.InteropServices
-Imports System.Security.Policy
 Public Class MainForm
 
 
