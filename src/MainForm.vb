@@ -141,9 +141,9 @@ Public Class MainForm
     Private Sub cmdDone_Click(sender As Object, e As EventArgs) Handles cmdDone.Click
 
         Dim binarydone As BinaryWriter
-        Dim snh As New FileStream(Application.StartupPath & "\docs\Temp\dt0f.img", FileMode.Open)
-        binarydone = New BinaryWriter(snh)
-        snh.Seek(39641136, SeekOrigin.Begin)
+        Dim dt0fStream As New FileStream(Application.StartupPath & "\docs\Temp\dt0f.img", FileMode.Open)
+        binarydone = New BinaryWriter(dt0fStream)
+        dt0fStream.Seek(39641136, SeekOrigin.Begin)
         Dim vernew As Byte = 0
 
         ' This is the reverse of the load mapping: index 0 writes 49 and index 1 writes 50.
@@ -155,11 +155,11 @@ Public Class MainForm
             binarydone.Write(vernew)
         End If
         binarydone.Close()
-        snh.Close()
+        dt0fStream.Close()
 
-        Dim sambatyte() As Byte = IO.File.ReadAllBytes(Application.StartupPath & "\docs\Temp\dt0f.img")
+        Dim dt0fBytes() As Byte = IO.File.ReadAllBytes(Application.StartupPath & "\docs\Temp\dt0f.img")
         ' The patched temp copy replaces the file the user picked.
-        IO.File.WriteAllBytes(dt0fold, sambatyte)
+        IO.File.WriteAllBytes(dt0fold, dt0fBytes)
         NotifyIcon1.BalloonTipIcon = ToolTipIcon.Info
         NotifyIcon1.BalloonTipTitle = "OF Changer 12"
         NotifyIcon1.BalloonTipText = "Save Successfullly Finished !"
@@ -210,14 +210,14 @@ Public Class MainForm
             ' through Open.FileName. The version edit therefore goes into this decrypted copy,
             ' never straight into the user's file.
             Open.FileName = Application.StartupPath & "\docs\Temp\EDIT.bin"
-            Dim sambadd As Byte() = System.IO.File.ReadAllBytes(Open.FileName)
+            Dim editBytes As Byte() = System.IO.File.ReadAllBytes(Open.FileName)
 
             ' The array is written out after the call, so the code relies on the native routine
             ' changing it in place over the full length.
-            Program._decrypt(sambadd, sambadd.Length)
+            Program._decrypt(editBytes, editBytes.Length)
 
 
-            System.IO.File.WriteAllBytes(Open.FileName, sambadd)
+            System.IO.File.WriteAllBytes(Open.FileName, editBytes)
 
             binaryeditreader = New BinaryReader(File.Open(Open.FileName, FileMode.Open))
             Try
@@ -298,12 +298,12 @@ Public Class MainForm
             ' encryption. Writing them after encryption would place them inside the encrypted
             ' bytes.
             Singnature()
-            Dim sambadd As Byte() = System.IO.File.ReadAllBytes(Open.FileName)
-            Program._encrypt(sambadd, sambadd.Length)
+            Dim editBytes As Byte() = System.IO.File.ReadAllBytes(Open.FileName)
+            Program._encrypt(editBytes, editBytes.Length)
 
             ' The re-encrypted bytes overwrite the file the user opened. The temp copy stays
             ' decrypted.
-            System.IO.File.WriteAllBytes(editold, sambadd)
+            System.IO.File.WriteAllBytes(editold, editBytes)
 
 
             NotifyIcon1.BalloonTipIcon = ToolTipIcon.Info
